@@ -78,11 +78,8 @@ Public Class Form1Tests
                     box.Close()
                 Next
             End Sub
-        Using f As New Form1()
-            f.Show()
-            f.dtPicker1.Value = Today
-            closer.Start()
-            f.btStart.PerformClick()
+        closer.Start()
+        Using f As Form1 = Started(Today)
             closer.Dispose()
             Assert.Equal("Erro!!!", boxTitle)
             Assert.False(f.Timer1.Enabled)
