@@ -11,8 +11,8 @@ Public Class Form1
         dMin = DateDiff(DateInterval.Minute, Now, dtPicker1.Value)
         dSec = DateDiff(DateInterval.Second, Now, dtPicker1.Value)
 
-        ' DateDiff counts minute boundaries crossed: 10:00:50 to 10:01:10 gives 1 minute but 20
-        ' seconds.
+        ' DateDiff counts whole minutes: 10:00:50 to 10:01:10 gives 0 minutes and 20 seconds, so the
+        ' last minute is shown in seconds.
         If dMin > 0 Then
             lblRest.Text = "Vou-me desligar dentro de " & dMin & " minutos."
         Else
