@@ -18,7 +18,7 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub J1_TheProgramOpensItsWindowAndEndsWhenItCloses()
+    Public Sub TheProgramOpensItsWindowAndEndsWhenItCloses()
         Dim title As String = Nothing, minDate As Date, button As String = Nothing
         Dim onIdle As EventHandler =
             Sub()
@@ -39,7 +39,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J2_CountsDownInMinutesThenInSeconds()
+    Public Sub CountsDownInMinutesThenInSeconds()
         Using f As Form1 = Started(Now.AddMinutes(5).AddSeconds(30))
             Pump(3, Function() f.lblRest.Text <> "")
             Assert.Equal("Vou-me desligar dentro de 5 minutos.", f.lblRest.Text)
@@ -55,7 +55,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J3_PararStopsTheCountdown()
+    Public Sub PararStopsTheCountdown()
         Using f As Form1 = Started(Now.AddMinutes(5))
             Pump(3, Function() f.btStart.Text = "Parar")
             f.btStart.PerformClick()
@@ -68,7 +68,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J4_APastTimeShowsTheErrorAndStartsNothing()
+    Public Sub APastTimeShowsTheErrorAndStartsNothing()
         Dim boxTitle As String = Nothing
         Dim closer As New Timer With {.Interval = 300}
         AddHandler closer.Tick,
@@ -89,7 +89,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J5_AtZeroTheTimerStopsAndShutDownRuns()
+    Public Sub AtZeroTheTimerStopsAndShutDownRuns()
         ' The stand-in stubs/ShutDown, found on PATH, records its arguments beside itself.
         Dim log As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/ShutDown.log")
         IO.File.Delete(log)
