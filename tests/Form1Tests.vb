@@ -97,7 +97,7 @@ Public Class Form1Tests
             Pump(5, Function() Not f.Timer1.Enabled)
             Assert.False(f.Timer1.Enabled)
         End Using
-        Pump(2, Function() IO.File.Exists(log))
+        Pump(2, Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log) <> "")
         Assert.Equal({"/f /s /t 0"}, IO.File.ReadAllLines(log))
     End Sub
 
